@@ -35,6 +35,8 @@ Public Class PictureBoxFlash
     Normal = 5
     CenterImage = 6
     StretchImage = 7
+    AutoSize = 8
+    Zoom = CenterImage
   End Enum
 
   Private Const _TimerInterval As Integer = 100
@@ -72,6 +74,8 @@ Public Class PictureBoxFlash
   Public Enum ImagesForAnimationEnum As Integer
     fromImageList = 1
     fromImageFolder = 2
+    ImageProvided = 3
+    SingleImage = ImageProvided
   End Enum
 
 
@@ -142,6 +146,7 @@ Public Class PictureBoxFlash
       If _Image Is Nothing Then
         Me.Refresh()
       Else
+        If _SizeMode = SizeModeEnum.AutoSize Then Me.Size = _Image.Size
         If Me.FlashIn Then
           _AlphaValue = _AlphaValueMax
           _FlashAction = FlashActionEnum.forShowingWithFlash
@@ -164,6 +169,7 @@ Public Class PictureBoxFlash
     Set(ByVal Value As SizeModeEnum)
       If _SizeMode = Value Then Exit Property
       _SizeMode = Value
+      If _SizeMode = SizeModeEnum.AutoSize And Not _Image Is Nothing Then Me.Size = _Image.Size
       If Me.DesignMode Then
         'In design mode
         ReDrawPictureBox()
@@ -464,6 +470,11 @@ Public Class PictureBoxFlash
     imageTop = 0
     imageWidth = Me.Width
     imageHeight = Me.Height
+    ' AutoSize draws the image at its own size from the top-left corner.
+    If Me.SizeMode = SizeModeEnum.AutoSize Then
+      _rectImage = New Rectangle(imageLeft, imageTop, Me.Image.Width, Me.Image.Height)
+      Return _rectImage
+    End If
     ' Square images take the Else branch. Both branches write straight into _rectImage as well
     ' as returning it.
     If Me.Image.Width > Me.Image.Height Then

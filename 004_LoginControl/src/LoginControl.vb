@@ -5,7 +5,7 @@ Imports System.ComponentModel
 ''' OnFailed and OnCancelPressed.
 ''' </summary>
 <System.AttributeUsageAttribute(AttributeTargets.All And Not AttributeTargets.GenericParameter)> _
-<System.ComponentModel.DefaultEvent("OnOKPressed"), System.ComponentModel.DefaultProperty("")> _
+<System.ComponentModel.DefaultEvent("OnSucceed"), System.ComponentModel.DefaultProperty("")> _
 Public Class LoginControl
     Inherits System.Windows.Forms.UserControl
 
@@ -457,6 +457,7 @@ Public Class LoginControl
     Enum PasswordModeEnum
         Simple
         Array
+        SingleUserOrPassword = Simple
     End Enum
 
     Private _PasswordMode As PasswordModeEnum
