@@ -644,7 +644,7 @@ Public Class frmMain
                 .FlashIn = False  ' Χωρίς εφέ εμφάνισης
                 .SizeMode = PictureBoxFlash.PictureBoxFlash.SizeModeEnum.AutoSize
                 ' The path resolves next to the executable, in the same way as the sound paths.
-                .Image = System.Drawing.Image.FromFile(Application.ExecutablePath & "\..\Logo.jpg")
+                .Image = System.Drawing.Image.FromFile(System.IO.Path.GetFullPath(Application.ExecutablePath & "\..\Logo.jpg"))
             End With
         Catch
         End Try
