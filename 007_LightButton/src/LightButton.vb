@@ -139,6 +139,19 @@ Public Class LightButton
         End Set
     End Property
 
+    ''' <summary>
+    ''' The form's DialogResult is set after the Click handlers have run, as Windows does: Mono
+    ''' closes a modal form (FormClosing included) as soon as its DialogResult is set.
+    ''' </summary>
+    Protected Overrides Sub OnClick(ByVal e As EventArgs)
+        Dim result As DialogResult = DialogResult
+        DialogResult = DialogResult.None
+        MyBase.OnClick(e)
+        DialogResult = result
+        Dim frm As Form = FindForm()
+        If Not frm Is Nothing AndAlso frm.Visible AndAlso result <> DialogResult.None Then frm.DialogResult = result
+    End Sub
+
     Protected Overrides Sub OnMouseEnter(ByVal e As EventArgs)
         _IsOver = True
         If _Enlarge Then

@@ -48,6 +48,7 @@ Public Class DialogWatcher
     Public Answer As DialogResult = DialogResult.Yes
     Private ReadOnly _Handler As Func(Of Form, Boolean)
     Private ReadOnly _Done As New List(Of Form)
+    Private ReadOnly _Seen As New List(Of Form)
     Private WithEvents _Timer As New Timer With {.Interval = 100}
 
     Public Sub New(Optional ByVal handler As Func(Of Form, Boolean) = Nothing)
@@ -58,6 +59,11 @@ Public Class DialogWatcher
     Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs) Handles _Timer.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
             If _Done.Contains(f) OrElse Not f.Modal Then Continue For
+            ' A form is answered on a tick after the one that first saw it shown, once its Load is over.
+            If Not _Seen.Contains(f) Or Not f.Visible Then
+                If f.Visible Then _Seen.Add(f)
+                Continue For
+            End If
             If f.GetType().Name = "MessageBoxForm" Then
                 _Done.Add(f)
                 Captions.Add(f.Text)
@@ -72,3 +78,28 @@ Public Class DialogWatcher
         _Timer.Dispose()
     End Sub
 End Class
+
+Public Module UiHelpers
+    ''' <summary>
+    ''' Raises a control's protected mouse event as a click on it would.
+    ''' </summary>
+    Public Sub RaiseMouse(ByVal ctrl As Control, ByVal eventName As String)
+        Dim method = GetType(Control).GetMethod("On" & eventName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If eventName.StartsWith("Mouse") And eventName <> "MouseEnter" And eventName <> "MouseLeave" And eventName <> "MouseHover" Then
+            method.Invoke(ctrl, {New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0)})
+        Else
+            method.Invoke(ctrl, {EventArgs.Empty})
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Lets the message loop run for a while, so timers tick and paints happen.
+    ''' </summary>
+    Public Sub Pump(ByVal milliseconds As Integer)
+        Dim until As Date = Date.Now.AddMilliseconds(milliseconds)
+        While Date.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+    End Sub
+End Module
