@@ -94,6 +94,7 @@ Public Class DataNavigator
         Dim tips() As String = {"Πρώτη", "Προηγούμενη", "Επόμενη", "Τελευταία", "Προσθήκη", "Διαγραφή", "Αποθήκευση"}
         For i As Integer = 0 To buttons.Length - 1
             buttons(i).Text = texts(i)
+            buttons(i).Name = CType(i, DataNavButtonsEnum).ToString()
             buttons(i).TabStop = False
             _ToolTip.SetToolTip(buttons(i), tips(i))
         Next

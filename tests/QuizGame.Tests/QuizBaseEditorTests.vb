@@ -1,0 +1,320 @@
+Imports QuizGame
+
+''' <summary>
+''' The question base editor: the password gate, then frmQuizBase with its navigator bar,
+''' frmFindQuestions and frmCategoryLevels, on a database of its own.
+''' </summary>
+Public Class QuizBaseEditorTests
+    Implements IDisposable
+
+    Private ReadOnly Db As New TestDatabase
+    Private Editor As frmQuizBase
+
+    Public Sub New()
+        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+        Module1.strConn = Db.ConnectionString
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Editor IsNot Nothing AndAlso Not Editor.IsDisposed Then
+            Using New DialogWatcher()
+                Editor.Close()
+                Editor.Dispose()
+            End Using
+        End If
+        Db.Dispose()
+    End Sub
+
+    Private Function OpenEditor() As frmQuizBase
+        Editor = New frmQuizBase
+        Editor.Show()
+        Application.DoEvents()
+        Return Editor
+    End Function
+
+    Private Sub Press(ByVal nav As DataNavigator.DataNavigator, ByVal button As String)
+        CType(nav.Controls(button), Button).PerformClick()
+    End Sub
+
+    Private Shared Sub Login(ByVal frm As Form, ByVal password As String)
+        frm.Controls.Find("txtPassword", True)(0).Text = password
+        CType(frm.Controls.Find("btnOK", True)(0), Button).PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub ThePasswordOpensTheEditorFromTheMenu()
+        Dim main As New frmMain
+        main.Show()
+        Dim caption As String = Nothing
+        Using watcher As New DialogWatcher(Function(f)
+                                               If TypeOf f Is frmEnterBase Then
+                                                   Login(f, "CHANGE_ME")
+                                                   Return True
+                                               ElseIf TypeOf f Is frmQuizBase Then
+                                                   caption = CType(f, frmQuizBase).DatQuestions.Caption
+                                                   f.Close()
+                                                   Return True
+                                               End If
+                                               Return False
+                                           End Function)
+            main.mnuQuestionsBase.PerformClick()
+            Assert.Equal({"Προπειδοποίηση"}, watcher.Captions)
+            main.Close()
+        End Using
+        Assert.Equal("1 / 12", caption)
+    End Sub
+
+    <Fact>
+    Public Sub ThreeWrongPasswordsCloseTheGateWithoutTheEditor()
+        Dim gate As New frmEnterBase
+        Dim editorOpened As Boolean = False
+        Using watcher As New DialogWatcher(Function(f)
+                                               If TypeOf f Is frmQuizBase Then editorOpened = True
+                                               Return False
+                                           End Function)
+            gate.Show()
+            For i As Integer = 1 To 3
+                Login(gate, "wrong" & i)
+            Next
+            Pump(300)
+            Assert.Equal({"Είσοδος", "Είσοδος", "Τέλος προσπαθειών"}, watcher.Captions)
+        End Using
+        Assert.False(gate.IsSucceed)
+        Assert.False(gate.Visible)
+        Assert.False(editorOpened)
+    End Sub
+
+    <Fact>
+    Public Sub CancelClosesTheGate()
+        Dim gate As New frmEnterBase
+        gate.Show()
+        CType(gate.Controls.Find("btnCancel", True)(0), Button).PerformClick()
+        Assert.False(gate.Visible)
+        Assert.False(gate.IsSucceed)
+    End Sub
+
+    <Fact>
+    Public Sub BrowseShowsEachQuestionWithItsFields()
+        OpenEditor()
+        Assert.Equal("1 / 12", Editor.DatQuestions.Caption)
+        Assert.Equal("Ιστορία", Editor.cboCategories.Text)
+        Assert.Equal("Εύκολο", Editor.cboLevels.Text)
+        Assert.Equal("Αθήνα", Editor.txtAnswer1.Text)
+        Assert.True(Editor.rdAnswer1.Checked)
+        Press(Editor.DatQuestions, "btnNext")
+        Assert.Equal("2 / 12", Editor.DatQuestions.Caption)
+        Assert.True(Editor.rdAnswer2.Checked)
+        Assert.Equal("Εικόνα", Editor.cboSynodeytiko.Text)
+        Assert.Equal("Media/Image1.png", Editor.txtFilePath.Text)
+        Press(Editor.DatQuestions, "btnLast")
+        Assert.Equal("12 / 12", Editor.DatQuestions.Caption)
+        Assert.Contains("σχετικότητας", Editor.txtQuestion.Text)
+        Assert.True(Editor.rdAnswer3.Checked)
+        Press(Editor.DatQuestions, "btnPrevious")
+        Press(Editor.DatQuestions, "btnFirst")
+        Assert.Equal("1 / 12", Editor.DatQuestions.Caption)
+    End Sub
+
+    <Fact>
+    Public Sub AnEditIsSavedBySaveAndByMovingOn()
+        OpenEditor()
+        Editor.txtQuestion.Text = "Αλλαγμένη ερώτηση;"
+        Editor.rdAnswer3.Checked = True
+        Press(Editor.DatQuestions, "btnSave")
+        Assert.Equal("Αλλαγμένη ερώτηση;|3", Db.Scalar("select Question || '|' || Correct from Questions where ID_Question=1"))
+        Press(Editor.DatQuestions, "btnNext")
+        Editor.txtAnswer1.Text = "Κανείς"
+        Editor.chkUsed.Checked = True
+        Press(Editor.DatQuestions, "btnNext")
+        Assert.Equal("Κανείς|1", Db.Scalar("select Answer1 || '|' || Used from Questions where ID_Question=2"))
+    End Sub
+
+    <Fact>
+    Public Sub ValidQuestionRefusesAMissingCategoryOrFile()
+        OpenEditor()
+        Using watcher As New DialogWatcher()
+            Editor.cboCategories.SelectedIndex = -1
+            Press(Editor.DatQuestions, "btnNext")
+            Assert.Equal("1 / 12", Editor.DatQuestions.Caption)
+            Editor.cboCategories.SelectedIndex = 0
+            Editor.cboSynodeytiko.SelectedIndex = 1
+            Editor.txtFilePath.Text = "Media/none.png"
+            Press(Editor.DatQuestions, "btnSave")
+            Assert.Equal({"Αποθήκευση ερώτησης", "Αρχείο εικόνας"}, watcher.Captions)
+        End Using
+        Assert.Equal("0|", Db.Scalar("select Synodeytiko_ID || '|' || ifnull(Filepath, '') from Questions where ID_Question=1"))
+    End Sub
+
+    <Fact>
+    Public Sub AddSavesTheNewQuestionAndFindsItAgain()
+        OpenEditor()
+        Press(Editor.DatQuestions, "btnAdd")
+        Assert.Equal("+ / 12", Editor.DatQuestions.Caption)
+        Assert.Equal("13", Editor.txtIDQuestion.Text)
+        Editor.cboCategories.SelectedIndex = 2
+        Editor.cboLevels.SelectedIndex = 0
+        Editor.txtQuestion.Text = "Πόσα πόδια έχει η αράχνη;"
+        Editor.txtAnswer1.Text = "Έξι"
+        Editor.txtAnswer2.Text = "Οκτώ"
+        Editor.txtAnswer3.Text = "Δέκα"
+        Editor.rdAnswer2.Checked = True
+        Press(Editor.DatQuestions, "btnSave")
+        Assert.Equal("3|1|Πόσα πόδια έχει η αράχνη;|2|0", Db.Scalar("select Category_ID || '|' || Level_ID || '|' || Question || '|' || Correct || '|' || Used from Questions where ID_Question=13"))
+        Assert.Equal("13 / 13", Editor.DatQuestions.Caption)
+        Assert.Equal("13", Editor.txtIDQuestion.Text)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteWhileAddingCancelsTheNewQuestion()
+        OpenEditor()
+        Press(Editor.DatQuestions, "btnNext")
+        Press(Editor.DatQuestions, "btnAdd")
+        Using New DialogWatcher()
+            Press(Editor.DatQuestions, "btnDelete")
+        End Using
+        Assert.Equal("2 / 12", Editor.DatQuestions.Caption)
+        Assert.Equal("2", Editor.txtIDQuestion.Text)
+        Press(Editor.DatQuestions, "btnAdd")
+        Assert.Equal("13", Editor.txtIDQuestion.Text)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteAsksAndRemovesTheQuestion()
+        OpenEditor()
+        Press(Editor.DatQuestions, "btnNext")
+        Using watcher As New DialogWatcher()
+            watcher.Answer = DialogResult.No
+            Press(Editor.DatQuestions, "btnDelete")
+            Assert.Equal("12", Db.Scalar("select count(*) from Questions"))
+            watcher.Answer = DialogResult.Yes
+            Press(Editor.DatQuestions, "btnDelete")
+        End Using
+        Assert.Equal("0", Db.Scalar("select count(*) from Questions where ID_Question=2"))
+        Assert.Equal("11", Db.Scalar("select count(*) from Questions"))
+        Assert.EndsWith("/ 11", Editor.DatQuestions.Caption)
+    End Sub
+
+    Private Sub Find(ByVal category As Integer, ByVal part As String)
+        Using New DialogWatcher(Function(f)
+                                    Dim dlg = TryCast(f, frmFindQuestions)
+                                    If dlg Is Nothing Then Return False
+                                    dlg.cboCategories.SelectedIndex = category
+                                    dlg.txtQuestionPart.Text = part
+                                    dlg.LbtnFind.PerformClick()
+                                    Return True
+                                End Function)
+            Editor.TbtnFindQuestions.PerformClick()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FindFiltersAndFilterOffStaysOnTheQuestion()
+        OpenEditor()
+        Find(3, "")
+        Assert.Equal("1 / 4 (Φίλτρο)", Editor.DatQuestions.Caption)
+        Assert.True(Editor.TbtnFilterOff.Visible)
+        Press(Editor.DatQuestions, "btnNext")
+        Assert.Equal("10", Editor.txtIDQuestion.Text)
+        Using watcher As New DialogWatcher()
+            Find(1, "Αϊνστάιν")
+            Assert.Equal(1, watcher.Captions.Count)
+        End Using
+        Assert.Equal("2 / 4 (Φίλτρο)", Editor.DatQuestions.Caption)
+        Editor.TbtnFilterOff.PerformClick()
+        Assert.Equal("10 / 12", Editor.DatQuestions.Caption)
+        Assert.Equal("10", Editor.txtIDQuestion.Text)
+        Assert.False(Editor.TbtnFilterOff.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub TheFindFilterJoinsItsConditions()
+        Using dm As New DataSetHolder(Db.ConnectionString)
+            Dim dlg As New frmFindQuestions(dm.Categories, dm.Levels)
+            dlg.Show()
+            dlg.cboCategories.SelectedIndex = 2
+            dlg.cboLevels.SelectedIndex = 3
+            dlg.txtQuestionPart.Text = "O'Neil"
+            dlg.LbtnFind.PerformClick()
+            Assert.Equal("Category_ID=2 AND Level_ID=3 AND Question LIKE '%O''Neil%'", dlg.FilterRow)
+            dlg.cboCategories.SelectedIndex = 0
+            dlg.txtQuestionPart.Text = ""
+            dlg.LbtnFind.PerformClick()
+            Assert.Equal("Level_ID=3", dlg.FilterRow)
+            dlg.Dispose()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ACategoryAddedInFrmCategoryLevelsAppearsInTheCombo()
+        OpenEditor()
+        Using New DialogWatcher(Function(f)
+                                    Dim dlg = TryCast(f, frmCategoryLevels)
+                                    If dlg Is Nothing Then Return False
+                                    Press(dlg.DatCategories, "btnAdd")
+                                    dlg.txtCategory.Text = "Τέχνη"
+                                    Press(dlg.DatCategories, "btnSave")
+                                    dlg.LbtnClose.PerformClick()
+                                    Return True
+                                End Function)
+            Editor.btnAddCategory.PerformClick()
+        End Using
+        Assert.Equal("4|Τέχνη", Db.Scalar("select ID_Category || '|' || Category from Categories where ID_Category=4"))
+        Assert.Equal(4, Editor.cboCategories.Items.Count)
+        Assert.Equal("Ιστορία", Editor.cboCategories.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ALevelIsChangedAndDeletedInFrmCategoryLevels()
+        Dim dlg As New frmCategoryLevels With {.SelectedTab = frmCategoryLevels.WhatTabEnum.Levels}
+        dlg.Show()
+        Assert.Equal(1, dlg.TabCategoryLevels.SelectedIndex)
+        Press(dlg.DatLevels, "btnLast")
+        dlg.txtLevelPoints.Text = "50"
+        Press(dlg.DatLevels, "btnSave")
+        Assert.True(dlg.HasSaved)
+        Assert.Equal("50", Db.Scalar("select Level_Points from Levels where ID_Level=3"))
+        Using New DialogWatcher()
+            Press(dlg.DatLevels, "btnDelete")
+        End Using
+        Assert.True(dlg.HasDeleted)
+        Assert.Equal("2", Db.Scalar("select count(*) from Levels"))
+        dlg.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DeletingIsNotOfferedWhileAQuestionIsBeingAdded()
+        Dim dlg As New frmCategoryLevels With {.IsAddNewModeQuestion = True}
+        dlg.Show()
+        Assert.False(dlg.DatCategories.ShowDeleteButton)
+        Assert.False(dlg.DatLevels.Controls("btnDelete").Visible)
+        dlg.Close()
+    End Sub
+
+End Class
+
+''' <summary>
+''' The Categories and Levels views, as frmQuizBase hands them to frmFindQuestions.
+''' </summary>
+Public Class DataSetHolder
+    Implements IDisposable
+    Private ReadOnly _Categories As New clsDataManager.clsDataManager
+    Private ReadOnly _Levels As New clsDataManager.clsDataManager
+    Public Sub New(ByVal conn As String)
+        _Categories.Open(conn, "Select * from Categories", CommandType.Text)
+        _Levels.Open(conn, "Select * from Levels", CommandType.Text)
+    End Sub
+    Public ReadOnly Property Categories As DataView
+        Get
+            Return _Categories.objDataView
+        End Get
+    End Property
+    Public ReadOnly Property Levels As DataView
+        Get
+            Return _Levels.objDataView
+        End Get
+    End Property
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _Categories.Close()
+        _Levels.Close()
+    End Sub
+End Class
