@@ -359,13 +359,12 @@ Public Class PictureBoxFlash
   Private Sub _TimerTicked(ByVal sender As Object, ByVal e As System.EventArgs)
     If _IsShowing Then
       _AlphaValue -= FlashValue
-      ' When the value falls below zero it is clamped to 0 and no repaint is requested here.
-      ' _Timer is switched off and _IsShowing cleared only by the next OnPaint that sees 0.
+      ' When the value falls below zero it is clamped to 0. The repaint that sees 0 draws the
+      ' image whole, switches _Timer off and clears _IsShowing.
       If _AlphaValue < 0 Then
         _AlphaValue = 0
-      Else
-        Me.Refresh()
       End If
+      Me.Refresh()
     End If
   End Sub
 
@@ -436,8 +435,8 @@ Public Class PictureBoxFlash
       Else
         Dim alphaMatrix As New Imaging.ColorMatrix
 
-        ' Matrix33 scales the alpha channel of every pixel by _AlphaValue.
-        alphaMatrix.Matrix33 = _AlphaValue
+        ' Matrix33 scales the alpha channel of every pixel: transparent at 255, whole at 0.
+        alphaMatrix.Matrix33 = CSng(_AlphaValueMax - _AlphaValue) / _AlphaValueMax
         Dim imageAttributes As New Imaging.ImageAttributes
         imageAttributes.SetColorMatrix(alphaMatrix)
         _rectImage = GetImageRect(pe)
