@@ -86,6 +86,7 @@ Public Class DataNavigator
     Private _ShowAddButton As Boolean = True
     Private _ShowDeleteButton As Boolean = True
     Private _ShowSaveButton As Boolean = True
+    Private _RowWidth As Integer
 
     Public Sub New()
         MyBase.New()
@@ -546,7 +547,15 @@ Public Class DataNavigator
                 x += w
             End If
         Next
+        _RowWidth = x
     End Sub
+
+    ''' <summary>
+    ''' With AutoSize on, the control fits its row of buttons and keeps its height.
+    ''' </summary>
+    Public Overrides Function GetPreferredSize(ByVal proposedSize As Size) As Size
+        Return New Size(_RowWidth, Height)
+    End Function
 
 #End Region
 

@@ -152,6 +152,18 @@ Public Class DataNavigatorTests
     End Sub
 
     <Fact>
+    Public Sub WithAutoSizeTheBarKeepsItsHeightAndTheButtonsFitIt()
+        Nav.Size = New Size(337, 25)
+        Nav.AutoSize = True
+        Nav.ShowDeleteButton = False
+        Host.PerformLayout()
+        Application.DoEvents()
+        Assert.Equal(25, Nav.Height)
+        Assert.Equal(New Rectangle(25, 0, 25, 25), Nav.Controls("btnPrevious").Bounds)
+        Assert.Equal(Nav.Controls("btnSave").Left, Nav.Controls("btnAdd").Right)
+    End Sub
+
+    <Fact>
     Public Sub TheButtonsOnlyTellTheFormAndCanBeSwitchedOff()
         OpenCategories()
         Dim told As New List(Of String)
