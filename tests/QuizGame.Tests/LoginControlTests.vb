@@ -45,17 +45,19 @@ Public Class LoginControlTests
     End Sub
 
     <Fact>
-    Public Sub ArrayModeChecksThePairs()
+    Public Sub ArrayModeChecksThePairsAndCountsItsTries()
         Login.PasswordMode = LoginControl.LoginControl.PasswordModeEnum.Array
         Login.PasswordsArray = {New LoginControl.LoginControl.PasswordsArrayItemStruct With {.Username = "anna", .Password = "a1"},
                                 New LoginControl.LoginControl.PasswordsArrayItemStruct With {.Username = "bill", .Password = "b2"}}
-        Using New DialogWatcher()
+        Login.Tries = 2
+        Using watcher As New DialogWatcher()
             Enter("anna", "b2")
             Enter("admin", "pw")
-            Assert.Empty(Events)
-            Enter("bill", "b2")
+            Assert.Single(watcher.Captions)
         End Using
-        Assert.Equal({"succeed"}, Events)
+        Assert.Equal({"failed"}, Events)
+        Enter("bill", "b2")
+        Assert.Equal({"failed", "succeed"}, Events)
     End Sub
 
     <Fact>

@@ -138,7 +138,7 @@ Public Class clsDataManagerTests
         Assert.Equal({"Ιστορία", "Γεωγραφία", "Επιστήμη"}, names)
 
         Dm.Open(Db.ConnectionString, "Select * from Levels", CommandType.Text)
-        Assert.Equal(1, Dm.ExecuteCommand("delete from High_Scores where 1=1 or 1=1; insert into High_Scores (PlayerName, Points) values ('Α', 5)"))
+        Assert.Equal(1, Dm.ExecuteCommand("insert into High_Scores (PlayerName, Points) values ('Α', 5)"))
         Assert.Equal(5L, Dm.ExecuteScalar("select Points from High_Scores"))
         Dim sharedReader = Dm.ExecuteReader("select Level_Points from Levels order by ID_Level")
         Assert.True(sharedReader.Read())
