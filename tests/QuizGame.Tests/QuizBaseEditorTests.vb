@@ -194,6 +194,24 @@ Public Class QuizBaseEditorTests
         Assert.EndsWith("/ 11", Editor.DatQuestions.Caption)
     End Sub
 
+    <Fact>
+    Public Sub TheKindComboShowsTheControlsOfTheKind()
+        OpenEditor()
+        Assert.False(Editor.txtFilePath.Visible)
+        Editor.cboSynodeytiko.SelectedIndex = 1
+        Assert.True(Editor.picImage.Visible)
+        Assert.False(Editor.btnPlay.Visible)
+        Editor.cboSynodeytiko.SelectedIndex = 2
+        Assert.True(Editor.btnPlay.Visible)
+        Assert.False(Editor.picImage.Visible)
+        Editor.txtFilePath.Text = "Media/Sound1.wav"
+        Using watcher As New DialogWatcher()
+            ' Mono cannot open a document with Process.Start; the form shows its message.
+            Editor.btnPlay.PerformClick()
+            Assert.Equal({"Αναπαραγωγή media"}, watcher.Captions)
+        End Using
+    End Sub
+
     Private Sub Find(ByVal category As Integer, ByVal part As String)
         Using New DialogWatcher(Function(f)
                                     Dim dlg = TryCast(f, frmFindQuestions)
