@@ -74,6 +74,10 @@ Public Class DataNavigator
     Private WithEvents btnAdd As New Button
     Private WithEvents btnDelete As New Button
     Private WithEvents btnSave As New Button
+    ''' <summary>
+    ''' The buttons in the order of DataNavButtonsEnum.
+    ''' </summary>
+    Private ReadOnly _Buttons() As Button = {btnFirst, btnPrevious, btnNext, btnLast, btnAdd, btnDelete, btnSave}
     Private lblCaption As New Label
     Private _ToolTip As New ToolTip
     Private _RsMode As EnumRsMode = EnumRsMode.Edit
@@ -90,19 +94,18 @@ Public Class DataNavigator
 
     Public Sub New()
         MyBase.New()
-        Dim buttons() As Button = {btnFirst, btnPrevious, btnNext, btnLast, btnAdd, btnDelete, btnSave}
         Dim texts() As String = {"|<", "<", ">", ">|", "+", "-", "✓"}
         Dim tips() As String = {"Πρώτη", "Προηγούμενη", "Επόμενη", "Τελευταία", "Προσθήκη", "Διαγραφή", "Αποθήκευση"}
-        For i As Integer = 0 To buttons.Length - 1
-            buttons(i).Text = texts(i)
-            buttons(i).Name = CType(i, DataNavButtonsEnum).ToString()
-            buttons(i).TabStop = False
-            _ToolTip.SetToolTip(buttons(i), tips(i))
+        For i As Integer = 0 To _Buttons.Length - 1
+            _Buttons(i).Text = texts(i)
+            _Buttons(i).Name = CType(i, DataNavButtonsEnum).ToString()
+            _Buttons(i).TabStop = False
+            _ToolTip.SetToolTip(_Buttons(i), tips(i))
         Next
         lblCaption.TextAlign = ContentAlignment.MiddleCenter
         lblCaption.BorderStyle = BorderStyle.FixedSingle
         lblCaption.BackColor = Color.White
-        Controls.AddRange(buttons)
+        Controls.AddRange(_Buttons)
         Controls.Add(lblCaption)
         _ToolTip.Active = False
         Size = New Size(337, 25)
@@ -305,8 +308,9 @@ Public Class DataNavigator
     <Browsable(False)> _
     Public ReadOnly Property RsPosition() As Integer
         Get
-            If Manager Is Nothing Then Return -1
-            Return Manager.Position
+            Dim cm As CurrencyManager = Manager
+            If cm Is Nothing Then Return -1
+            Return cm.Position
         End Get
     End Property
 
@@ -398,7 +402,8 @@ Public Class DataNavigator
 
     Public Sub RsRefresh()
         _Data.RsRefresh()
-        If Not Manager Is Nothing Then Manager.Refresh()
+        Dim cm As CurrencyManager = Manager
+        If Not cm Is Nothing Then cm.Refresh()
     End Sub
 
     ''' <summary>
@@ -411,10 +416,11 @@ Public Class DataNavigator
             If _PrimaryKeyIncrementalType = PrimaryKeyIncrementalTypeEnum.IncrementalLong Then
                 NewKey = _Data.RsGetMaxValue(_Data.objDataView.Table.Columns(0).ColumnName) + 1
             End If
-            Manager.AddNew()
+            Dim cm As CurrencyManager = Manager
+            cm.AddNew()
             If _PrimaryKeyIncrementalType = PrimaryKeyIncrementalTypeEnum.IncrementalLong Then
-                CType(Manager.Current, DataRowView).Item(0) = NewKey
-                Manager.Refresh()
+                CType(cm.Current, DataRowView).Item(0) = NewKey
+                cm.Refresh()
             End If
             _RsMode = EnumRsMode.Add
             Return True
@@ -428,12 +434,13 @@ Public Class DataNavigator
     ''' Ends the edit of the current row and saves every change to the database.
     ''' </summary>
     Public Function RsUpdate() As Boolean
+        Dim cm As CurrencyManager = Manager
         Try
-            If Not Manager Is Nothing AndAlso Manager.Position >= 0 Then
-                For Each bind As Binding In Manager.Bindings
+            If Not cm Is Nothing AndAlso cm.Position >= 0 Then
+                For Each bind As Binding In cm.Bindings
                     bind.WriteValue()
                 Next
-                Manager.EndCurrentEdit()
+                cm.EndCurrentEdit()
             End If
         Catch e As Exception
             RaiseEvent OnDataError(Me, "Δεν μπορώ να ολοκληρώσω τις αλλαγές της εγγραφής" & vbCrLf & vbCrLf & e.Message)
@@ -449,10 +456,11 @@ Public Class DataNavigator
     ''' Drops a pending add or the edits of the rows not yet saved.
     ''' </summary>
     Public Function RsCancelUpdate() As Boolean
-        If Not Manager Is Nothing Then Manager.CancelCurrentEdit()
+        Dim cm As CurrencyManager = Manager
+        If Not cm Is Nothing Then cm.CancelCurrentEdit()
         _RsMode = EnumRsMode.Edit
         Dim ok As Boolean = _Data.RsCancelUpdate()
-        If Not Manager Is Nothing Then Manager.Refresh()
+        If Not cm Is Nothing Then cm.Refresh()
         Return ok
     End Function
 
@@ -523,8 +531,7 @@ Public Class DataNavigator
     End Sub
 
     Public Sub SetButtonEnable(ByVal Button As DataNavButtonsEnum, ByVal Enable As Boolean)
-        Dim buttons() As Button = {btnFirst, btnPrevious, btnNext, btnLast, btnAdd, btnDelete, btnSave}
-        buttons(Button).Enabled = Enable
+        _Buttons(Button).Enabled = Enable
     End Sub
 
     Private Sub _Data_OnDataError(ByVal ErrorMsg As String) Handles _Data.OnDataError

@@ -85,7 +85,7 @@ Public Module UiHelpers
     ''' </summary>
     Public Sub RaiseMouse(ByVal ctrl As Control, ByVal eventName As String)
         Dim method = GetType(Control).GetMethod("On" & eventName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        If eventName.StartsWith("Mouse") And eventName <> "MouseEnter" And eventName <> "MouseLeave" And eventName <> "MouseHover" Then
+        If method.GetParameters()(0).ParameterType Is GetType(MouseEventArgs) Then
             method.Invoke(ctrl, {New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0)})
         Else
             method.Invoke(ctrl, {EventArgs.Empty})
