@@ -140,8 +140,8 @@ Public Class LightButton
     End Property
 
     ''' <summary>
-    ''' The form's DialogResult is set after the Click handlers have run, as Windows does: Mono
-    ''' closes a modal form (FormClosing included) as soon as its DialogResult is set.
+    ''' The form's DialogResult is set after the Click handlers have run, because under Mono setting
+    ''' a modal form's DialogResult closes it at once, before the handlers could read its controls.
     ''' </summary>
     Protected Overrides Sub OnClick(ByVal e As EventArgs)
         Dim result As DialogResult = DialogResult

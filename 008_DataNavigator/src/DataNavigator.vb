@@ -387,7 +387,13 @@ Public Class DataNavigator
         Return _Data.RsGetMaxValue(FieldName)
     End Function
 
+    ''' <summary>
+    ''' Under Mono the form's binding manager keeps its position when the view shrinks, so it is put
+    ''' on the first row before the filter, which ends the edit of the row left as a move does.
+    ''' </summary>
     Public Function RsFilter(ByVal strFilter As String) As Boolean
+        Dim cm As CurrencyManager = Manager
+        If Not cm Is Nothing AndAlso cm.Count > 0 Then cm.Position = 0
         Return _Data.RsFilter(strFilter)
     End Function
 

@@ -4,7 +4,6 @@ Imports Mono.Data.Sqlite
 Namespace Global.System.Data.OleDb
 
     Public Class OleDbDataReader
-        Implements IDisposable
 
         Private Inner As SqliteDataReader
 
@@ -16,22 +15,6 @@ Namespace Global.System.Data.OleDb
             Return Inner.Read()
         End Function
 
-        Public ReadOnly Property FieldCount() As Integer
-            Get
-                Return Inner.FieldCount
-            End Get
-        End Property
-
-        Public Function GetName(ByVal ordinal As Integer) As String
-            Return Inner.GetName(ordinal)
-        End Function
-
-        Default Public ReadOnly Property Item(ByVal ordinal As Integer) As Object
-            Get
-                Return Inner(ordinal)
-            End Get
-        End Property
-
         Default Public ReadOnly Property Item(ByVal name As String) As Object
             Get
                 Return Inner(name)
@@ -40,10 +23,6 @@ Namespace Global.System.Data.OleDb
 
         Public Sub Close()
             Inner.Close()
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Inner.Dispose()
         End Sub
 
     End Class

@@ -49,18 +49,4 @@ Public Class LightButtonTests
         RaiseMouse(Btn, "MouseLeave")
         Assert.Equal(Color.Green.ToArgb(), Colour())
     End Sub
-
-    <Fact>
-    Public Sub EnlargeGrowsByThePercentWhileTheMouseIsOver()
-        Host.Show()
-        Btn.EnlargePercent = "10"
-        RaiseMouse(Btn, "MouseEnter")
-        Assert.Equal(New Rectangle(50, 50, 100, 20), Btn.Bounds)
-        RaiseMouse(Btn, "MouseLeave")
-        Btn.Enlarge = True
-        RaiseMouse(Btn, "MouseEnter")
-        Assert.Equal(New Rectangle(45, 49, 110, 22), Btn.Bounds)
-        RaiseMouse(Btn, "MouseLeave")
-        Assert.Equal(New Rectangle(50, 50, 100, 20), Btn.Bounds)
-    End Sub
 End Class

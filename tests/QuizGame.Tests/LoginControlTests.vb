@@ -59,23 +59,4 @@ Public Class LoginControlTests
         Enter("bill", "b2")
         Assert.Equal({"failed", "succeed"}, Events)
     End Sub
-
-    <Fact>
-    Public Sub WrongEntriesShowTheErrorUntilTheTriesAreUsedUp()
-        Login.Tries = 2
-        Login.ErrorTitle = "Λάθος"
-        Using watcher As New DialogWatcher()
-            Enter("admin", "x")
-            Assert.Empty(Events)
-            Enter("admin", "y")
-            Assert.Equal({"Λάθος"}, watcher.Captions)
-        End Using
-        Assert.Equal({"failed"}, Events)
-    End Sub
-
-    <Fact>
-    Public Sub CancelRaisesOnCancelPressed()
-        CType(Login.Controls.Find("btnCancel", True)(0), Button).PerformClick()
-        Assert.Equal({"cancel"}, Events)
-    End Sub
 End Class

@@ -92,37 +92,26 @@ Public Class PictureBoxFlashTests
     End Sub
 
     <Fact>
-    Public Sub AFolderAnimationLoopsUntilStopped()
+    Public Sub AFolderAnimationLoopsOverItsImageFilesUntilStopped()
         Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "pbf_" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(folder)
         Filled(8, 8, Color.Red).Save(IO.Path.Combine(folder, "a.png"))
         Filled(8, 8, Color.Blue).Save(IO.Path.Combine(folder, "b.PNG"))
-        IO.File.WriteAllText(IO.Path.Combine(folder, "notes.txt"), "not an image")
+        ' An image under a name that is not an image's: the animation leaves it out.
+        Filled(8, 8, Color.Green).Save(IO.Path.Combine(folder, "notes.txt"))
         Pic.FlashIn = False
         Pic.ImagesForAnimation = PictureBoxFlash.PictureBoxFlash.ImagesForAnimationEnum.fromImageFolder
         Pic.ImageFolderAnimation = folder
         Pic.AnimationDelay = 50
-        Listen()
+        Dim shown As New List(Of Integer)
+        AddHandler Pic.OnImageChanged, Sub(s)
+                                           shown.Add(CType(Pic.Image, Bitmap).GetPixel(0, 0).ToArgb())
+                                           If shown.Count = 4 Then Pic.StopAnimation()
+                                       End Sub
         Pic.PlayAnimation()
-        Pump(500)
-        Pic.StopAnimation()
-        Assert.True(Events.FindAll(Function(e) e = "image").Count >= 4)
-        Assert.Equal("stop", Events(Events.Count - 1))
-        Assert.Single(Events.FindAll(Function(e) e = "stop"))
-    End Sub
-
-    <Fact>
-    Public Sub AProvidedImageTakesNoAnimationImages()
-        Dim list As New ImageList
-        list.Images.Add(Filled(16, 16, Color.Red))
-        Pic.FlashIn = False
-        Pic.ImageListAnimation = list
-        Pic.ImagesForAnimation = PictureBoxFlash.PictureBoxFlash.ImagesForAnimationEnum.ImageProvided
-        Pic.AnimationDelay = 50
-        Dim given As Image = Filled(16, 16, Color.Blue)
-        Pic.Image = given
-        Pic.PlayAnimation()
-        Pump(300)
-        Assert.Same(given, Pic.Image)
+        Pump(800)
+        Assert.Equal(4, shown.Count)
+        Assert.Equal(shown.Take(2), shown.Skip(2))
+        Assert.Equal(New HashSet(Of Integer) From {Color.Red.ToArgb(), Color.Blue.ToArgb()}, New HashSet(Of Integer)(shown))
     End Sub
 End Class

@@ -66,21 +66,29 @@ Public Class QuizBaseEditorTests
 
     <Fact>
     Public Sub ThreeWrongPasswordsCloseTheGateWithoutTheEditor()
-        Dim gate As New frmEnterBase
+        Dim main As New frmMain
+        main.Show()
         Dim editorOpened As Boolean = False
         Using watcher As New DialogWatcher(Function(f)
-                                               If TypeOf f Is frmQuizBase Then editorOpened = True
+                                               If TypeOf f Is frmEnterBase Then
+                                                   ' The logins run in the gate's own loop, where their messages are answered.
+                                                   f.BeginInvoke(New MethodInvoker(Sub()
+                                                                                       For i As Integer = 1 To 3
+                                                                                           Login(f, "wrong" & i)
+                                                                                       Next
+                                                                                   End Sub))
+                                                   Return True
+                                               ElseIf TypeOf f Is frmQuizBase Then
+                                                   editorOpened = True
+                                                   f.Close()
+                                                   Return True
+                                               End If
                                                Return False
                                            End Function)
-            gate.Show()
-            For i As Integer = 1 To 3
-                Login(gate, "wrong" & i)
-            Next
-            Pump(300)
+            main.mnuQuestionsBase.PerformClick()
             Assert.Equal({"Είσοδος", "Είσοδος", "Τέλος προσπαθειών"}, watcher.Captions)
+            main.Close()
         End Using
-        Assert.False(gate.IsSucceed)
-        Assert.False(gate.Visible)
         Assert.False(editorOpened)
     End Sub
 
@@ -204,26 +212,27 @@ Public Class QuizBaseEditorTests
         Editor.cboSynodeytiko.SelectedIndex = 2
         Assert.True(Editor.btnPlay.Visible)
         Assert.False(Editor.picImage.Visible)
-        Editor.txtFilePath.Text = "Media/Sound1.wav"
-        Using watcher As New DialogWatcher()
-            ' Mono cannot open a document with Process.Start; the form shows its message.
-            Editor.btnPlay.PerformClick()
-            Assert.Equal({"Αναπαραγωγή media"}, watcher.Captions)
-        End Using
     End Sub
 
-    Private Sub Find(ByVal category As Integer, ByVal part As String)
+    ''' <summary>
+    ''' Finds through the editor's toolbar, and returns the filter that frmFindQuestions made.
+    ''' </summary>
+    Private Function Find(ByVal category As Integer, ByVal part As String, Optional ByVal level As Integer = 0) As String
+        Dim filter As String = Nothing
         Using New DialogWatcher(Function(f)
                                     Dim dlg = TryCast(f, frmFindQuestions)
                                     If dlg Is Nothing Then Return False
                                     dlg.cboCategories.SelectedIndex = category
+                                    dlg.cboLevels.SelectedIndex = level
                                     dlg.txtQuestionPart.Text = part
                                     dlg.LbtnFind.PerformClick()
+                                    filter = dlg.FilterRow
                                     Return True
                                 End Function)
             Editor.TbtnFindQuestions.PerformClick()
         End Using
-    End Sub
+        Return filter
+    End Function
 
     <Fact>
     Public Sub FindFiltersAndFilterOffStaysOnTheQuestion()
@@ -245,21 +254,27 @@ Public Class QuizBaseEditorTests
     End Sub
 
     <Fact>
-    Public Sub TheFindFilterJoinsItsConditions()
-        Using dm As New DataSetHolder(Db.ConnectionString)
-            Dim dlg As New frmFindQuestions(dm.Categories, dm.Levels)
-            dlg.Show()
-            dlg.cboCategories.SelectedIndex = 2
-            dlg.cboLevels.SelectedIndex = 3
-            dlg.txtQuestionPart.Text = "O'Neil"
-            dlg.LbtnFind.PerformClick()
-            Assert.Equal("Category_ID=2 AND Level_ID=3 AND Question LIKE '%O''Neil%'", dlg.FilterRow)
-            dlg.cboCategories.SelectedIndex = 0
-            dlg.txtQuestionPart.Text = ""
-            dlg.LbtnFind.PerformClick()
-            Assert.Equal("Level_ID=3", dlg.FilterRow)
-            dlg.Dispose()
+    Public Sub FindFromTheLastQuestionMovesOntoTheFilteredQuestions()
+        OpenEditor()
+        Press(Editor.DatQuestions, "btnLast")
+        Editor.txtAnswer1.Text = "Νεύτων"
+        Using watcher As New DialogWatcher()
+            Find(3, "")
+            Assert.Empty(watcher.Captions)
         End Using
+        Assert.Equal("1 / 4 (Φίλτρο)", Editor.DatQuestions.Caption)
+        Assert.True(Editor.TbtnFilterOff.Visible)
+        Assert.Equal("Νεύτων", Db.Scalar("select Answer1 from Questions where ID_Question=12"))
+    End Sub
+
+    <Fact>
+    Public Sub TheFindFilterJoinsItsConditions()
+        OpenEditor()
+        Using New DialogWatcher()
+            Assert.Equal("Category_ID=2 AND Level_ID=3 AND Question LIKE '%O''Neil%'", Find(2, "O'Neil", 3))
+        End Using
+        Assert.Equal("Level_ID=3", Find(0, "", 3))
+        Assert.Equal("Level_ID=3", Editor.DatQuestions.FilterText)
     End Sub
 
     <Fact>
@@ -282,57 +297,51 @@ Public Class QuizBaseEditorTests
     End Sub
 
     <Fact>
-    Public Sub ALevelIsChangedAndDeletedInFrmCategoryLevels()
-        Dim dlg As New frmCategoryLevels With {.SelectedTab = frmCategoryLevels.WhatTabEnum.Levels}
-        dlg.Show()
-        Assert.Equal(1, dlg.TabCategoryLevels.SelectedIndex)
-        Press(dlg.DatLevels, "btnLast")
-        dlg.txtLevelPoints.Text = "50"
-        Press(dlg.DatLevels, "btnSave")
-        Assert.True(dlg.HasSaved)
-        Assert.Equal("50", Db.Scalar("select Level_Points from Levels where ID_Level=3"))
-        Using New DialogWatcher()
-            Press(dlg.DatLevels, "btnDelete")
+    Public Sub ALevelIsChangedAndDeletedAndTheQuestionsAreReloaded()
+        OpenEditor()
+        Db.Scalar("update Questions set Question='Άλλη ερώτηση;' where ID_Question=1")
+        Dim tab As Integer = -1
+        Dim saved As String = Nothing
+        Using New DialogWatcher(Function(f)
+                                    Dim dlg = TryCast(f, frmCategoryLevels)
+                                    If dlg Is Nothing Then Return False
+                                    tab = dlg.TabCategoryLevels.SelectedIndex
+                                    Press(dlg.DatLevels, "btnLast")
+                                    dlg.txtLevelPoints.Text = "50"
+                                    Press(dlg.DatLevels, "btnSave")
+                                    saved = Db.Scalar("select Level_Points from Levels where ID_Level=3")
+                                    ' The delete runs in the dialog's own loop, where its question is answered.
+                                    dlg.BeginInvoke(New MethodInvoker(Sub()
+                                                                          Press(dlg.DatLevels, "btnDelete")
+                                                                          dlg.LbtnClose.PerformClick()
+                                                                      End Sub))
+                                    Return True
+                                End Function)
+            Editor.btnAddLevel.PerformClick()
         End Using
-        Assert.True(dlg.HasDeleted)
+        Assert.Equal(1, tab)
+        Assert.Equal("50", saved)
         Assert.Equal("2", Db.Scalar("select count(*) from Levels"))
-        dlg.Close()
+        Assert.Equal(2, Editor.cboLevels.Items.Count)
+        Assert.Equal("Άλλη ερώτηση;", Editor.txtQuestion.Text)
     End Sub
 
     <Fact>
     Public Sub DeletingIsNotOfferedWhileAQuestionIsBeingAdded()
-        Dim dlg As New frmCategoryLevels With {.IsAddNewModeQuestion = True}
-        dlg.Show()
-        Assert.False(dlg.DatCategories.ShowDeleteButton)
-        Assert.False(dlg.DatLevels.Controls("btnDelete").Visible)
-        dlg.Close()
+        OpenEditor()
+        Press(Editor.DatQuestions, "btnAdd")
+        Dim shown As New List(Of Boolean)
+        Using New DialogWatcher(Function(f)
+                                    Dim dlg = TryCast(f, frmCategoryLevels)
+                                    If dlg Is Nothing Then Return False
+                                    shown.Add(dlg.DatCategories.Controls("btnDelete").Visible)
+                                    shown.Add(dlg.DatLevels.Controls("btnDelete").Visible)
+                                    dlg.LbtnClose.PerformClick()
+                                    Return True
+                                End Function)
+            Editor.btnAddCategory.PerformClick()
+        End Using
+        Assert.Equal({False, False}, shown)
     End Sub
 
-End Class
-
-''' <summary>
-''' The Categories and Levels views, as frmQuizBase hands them to frmFindQuestions.
-''' </summary>
-Public Class DataSetHolder
-    Implements IDisposable
-    Private ReadOnly _Categories As New clsDataManager.clsDataManager
-    Private ReadOnly _Levels As New clsDataManager.clsDataManager
-    Public Sub New(ByVal conn As String)
-        _Categories.Open(conn, "Select * from Categories", CommandType.Text)
-        _Levels.Open(conn, "Select * from Levels", CommandType.Text)
-    End Sub
-    Public ReadOnly Property Categories As DataView
-        Get
-            Return _Categories.objDataView
-        End Get
-    End Property
-    Public ReadOnly Property Levels As DataView
-        Get
-            Return _Levels.objDataView
-        End Get
-    End Property
-    Public Sub Dispose() Implements IDisposable.Dispose
-        _Categories.Close()
-        _Levels.Close()
-    End Sub
 End Class

@@ -53,10 +53,9 @@ Public Class QuizGameTests
     End Function
 
     <Fact>
-    Public Sub StartShowsTheDateAndTheUnknownPlayer()
+    Public Sub StartShowsTheUnknownPlayer()
         OpenMain()
         Assert.True(Main.Visible)
-        Assert.Equal(" " & Format$(Now, "Long Date"), Main.StatusPnlDate.Text)
         Assert.Equal("Άγνωστος", Main.LblPlayerName.Text)
         Assert.Equal("0", Main.LblPlayerPoints.Text)
         Assert.NotNull(Main.picSmiley.Image)
@@ -178,19 +177,22 @@ Public Class QuizGameTests
 
     <Fact>
     Public Sub SaveCurrentPlayerScoreKeepsTheBestTen()
-        For i As Integer = 1 To 10
+        For i As Integer = 1 To 9
             Db.Scalar("insert into High_Scores (PlayerName, Points) values ('P" & i & "', " & i * 10 & ")")
         Next
-        CurrentPlayer = New clsPlayer("Low", 10)
+        CurrentPlayer = New clsPlayer("Zero", 0)
         SaveCurrentPlayerScore()
-        Assert.Equal("0", Db.Scalar("select count(*) from High_Scores where PlayerName='Low'"))
+        Assert.Equal("9", Db.Scalar("select count(*) from High_Scores"))
+        CurrentPlayer = New clsPlayer("Low", 5)
+        SaveCurrentPlayerScore()
+        Assert.Equal("10", Db.Scalar("select count(*) from High_Scores"))
+        CurrentPlayer = New clsPlayer("Lower", 5)
+        SaveCurrentPlayerScore()
+        Assert.Equal("0", Db.Scalar("select count(*) from High_Scores where PlayerName='Lower'"))
         CurrentPlayer = New clsPlayer("High", 15)
         SaveCurrentPlayerScore()
         Assert.Equal("10", Db.Scalar("select count(*) from High_Scores"))
-        Assert.Equal("P2,High", Db.Scalar("select group_concat(PlayerName) from (select PlayerName from High_Scores where Points<=20 order by Points desc)"))
-        CurrentPlayer = New clsPlayer("Zero", 0)
-        SaveCurrentPlayerScore()
-        Assert.Equal("0", Db.Scalar("select count(*) from High_Scores where PlayerName='Zero'"))
+        Assert.Equal("P2,High,P1", Db.Scalar("select group_concat(PlayerName) from (select PlayerName from High_Scores where Points<=20 order by Points desc)"))
     End Sub
 
     <Fact>

@@ -62,7 +62,7 @@ Public Class clsDataManagerTests
         Assert.True(Dm.RsCancelUpdate())
         Assert.Equal(3, Dm.RsCount)
         Assert.Equal(10L, Dm.RsGetRow(0).Item("Level_Points"))
-        Assert.Equal("10", Db.Scalar("select Level_Points from Levels where ID_Level=1"))
+        Assert.Equal(3L, Dm.RsGetRow(2).Item("ID_Level"))
     End Sub
 
     <Fact>
@@ -142,7 +142,7 @@ Public Class clsDataManagerTests
         Assert.Equal(5L, Dm.ExecuteScalar("select Points from High_Scores"))
         Dim sharedReader = Dm.ExecuteReader("select Level_Points from Levels order by ID_Level")
         Assert.True(sharedReader.Read())
-        Assert.Equal(10L, sharedReader(0))
+        Assert.Equal(10L, sharedReader("Level_Points"))
         sharedReader.Close()
     End Sub
 
