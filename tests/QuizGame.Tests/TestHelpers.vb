@@ -39,7 +39,9 @@ End Class
 
 ''' <summary>
 ''' Answers the modal dialogs that open while a test runs, so no test waits on one. Message boxes
-''' get Answer (their captions are kept in Captions); other modal forms go to the handler.
+''' get Answer (their captions are kept in Captions); other modal forms go to the handler. The
+''' timer does not tick while a handler runs, so a handler hands work that opens a dialog to the
+''' form's own loop (BeginInvoke).
 ''' </summary>
 Public Class DialogWatcher
     Implements IDisposable
