@@ -84,7 +84,6 @@ Public Class DataNavigator
     Private _AutoUpdateAfterMove As Boolean = False
     Private _RefreshAfterInsert As Boolean = False
     Private _CaptionWidth As Integer = 100
-    Private _FindTypeForString As FindTypeForStringEnum = FindTypeForStringEnum.LikeStartOrEqual
     Private _PrimaryKeyIncrementalType As PrimaryKeyIncrementalTypeEnum = PrimaryKeyIncrementalTypeEnum.IncrementalLong
     Private _AutoSizeMode As AutoSizeModeEnum = AutoSizeModeEnum.SameAsControlSize
     Private _ShowAddButton As Boolean = True
@@ -166,10 +165,9 @@ Public Class DataNavigator
     <Category("Data")> _
     Public Property FindTypeForString() As FindTypeForStringEnum
         Get
-            Return _FindTypeForString
+            Return CType(_Data.FindTypeForString, FindTypeForStringEnum)
         End Get
         Set(ByVal Value As FindTypeForStringEnum)
-            _FindTypeForString = Value
             _Data.FindTypeForString = CType(Value, clsDataManager.clsDataManager.FindTypeForStringEnum)
         End Set
     End Property
