@@ -74,7 +74,8 @@ Public Class frmMain
         'Anoigma toy pinaka erwthsewn
         If Not DatQuestions.Open(strConn, "Select * from Questions", CommandType.Text) Then
             MsgBox("Δεν μπορώ να ανοίξω τον πίνακα Ερωτήσεων της Βάσης", MsgBoxStyle.Exclamation, "QuizGame")
-            ' Me.Close goes through FormClosing like every other exit path.
+            ' The game cannot run without its questions, so it closes without the exit question.
+            RemoveHandler Me.FormClosing, AddressOf frmMain_FormClosing
             Me.Close()
             Exit Sub
         End If
@@ -350,6 +351,10 @@ Public Class frmMain
             If SoundsOn Then PlaySound(SoundsPath.NewPlayer)
         End If
 
+        objCtrlPanel.Dispose()
+
+        'Return default cursor
+        Call SetDefaultCursor()
     End Sub
     Private Sub ShowHighScores()
         'Show High Scores
@@ -460,6 +465,7 @@ Public Class frmMain
         btnPlay.Visible = False
 
         'Sbhse thn eikona ths erwthshs
+        If Not picQuestion.Image Is Nothing Then picQuestion.Image.Dispose()
         picQuestion.Image = Nothing
 
         'Reset Correct Answer
@@ -660,7 +666,9 @@ Public Class frmMain
             With picQuestion
                 .FlashIn = True 'Με εφέ εμφάνισης
                 .SizeMode = PictureBoxFlash.PictureBoxFlash.SizeModeEnum.StretchImage
+                Dim OldImage As Image = .Image
                 .Image = System.Drawing.Image.FromFile(ImagePath)
+                If Not OldImage Is Nothing Then OldImage.Dispose()
             End With
         Catch ex As Exception
             ' The picture stays empty and the question can still be answered.

@@ -340,7 +340,7 @@ Public Class frmQuizBase
                 ' repeats the existence check before a save or a move.
                 txtFilePath.Select()
             Finally
-                img = Nothing
+                If Not img Is Nothing Then img.Dispose()
             End Try
         ElseIf _Synodeytiko = SynodeytikoEnum.HasSound Or _Synodeytiko = SynodeytikoEnum.HasVideo Then
             Dim Typos As String = CType(IIf(_Synodeytiko = SynodeytikoEnum.HasSound, "ήχου", "βίντεο"), String)
@@ -450,7 +450,9 @@ Public Class frmQuizBase
                 Try
                     If strFilePath.Length > 0 Then
                         strFilePath = CType(IIf(System.IO.File.Exists(strFilePath), strFilePath, strAppPath & strFilePath), String)
+                        Dim OldImage As Image = picImage.Image
                         picImage.Image = Image.FromFile(strFilePath)
+                        If Not OldImage Is Nothing Then OldImage.Dispose()
                     Else
                         picImage.Image = Nothing
                     End If
@@ -650,8 +652,9 @@ Public Class frmQuizBase
     End Sub
 
     Private Sub RefreshQuestions()
-        ' The current ID is kept so the same record can be reselected after the reload.
-        Dim IdQuestation As Long = CLng(txtIDQuestion.Text)
+        ' The current ID is kept so the same record can be reselected after the reload. With no
+        ' record shown the box is empty and the ID is 0.
+        Dim IdQuestation As Long = CLng(Val(txtIDQuestion.Text))
         SetWaitCursor()
         Try
             _IsRefreshing = True

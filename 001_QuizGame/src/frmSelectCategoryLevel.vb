@@ -46,15 +46,15 @@ Public Class frmSelectCategoryLevel
             If .CategoryID = -1 Then
                 Me.LstCategories.SelectedIndex = -1
             Else
-                ' This assumes ID values start at 1 and follow row order in the view: CategoryID 3
-                ' selects the third row, index 2. An ID past the last row is not clamped.
-                Me.LstCategories.SelectedIndex = CInt(.CategoryID - 1)
+                ' The row with the stored ID is selected, wherever it stands; an ID that no row has
+                ' selects nothing.
+                Me.LstCategories.SelectedIndex = CInt(DatCategories.RsFind("ID_Category", .CategoryID))
             End If
             If .LevelID = -1 Then
                 Me.LstLevels.SelectedIndex = -1
             Else
-                ' Levels follow the same rule: LevelID 1 selects the first row.
-                Me.LstLevels.SelectedIndex = CInt(.LevelID - 1)
+                ' Levels follow the same rule.
+                Me.LstLevels.SelectedIndex = CInt(DatLevels.RsFind("ID_Level", .LevelID))
             End If
         End With
 

@@ -606,7 +606,8 @@ Public Class clsDataManager
     End Function
 
     ''' <summary>
-    ''' The connection is not disposed here because the returned reader reads through it.
+    ''' The connection is not disposed here because the returned reader reads through it; closing
+    ''' the reader closes the connection.
     ''' </summary>
     Public Function ExecuteReader(ByVal strSQL As String, ByVal strConnectionString As String) As OleDbDataReader
         Dim objConnection As New OleDbConnection
@@ -616,8 +617,9 @@ Public Class clsDataManager
             objConnection.Open()
 
             objCommand = New OleDbCommand(strSQL, objConnection)
-            Return objCommand.ExecuteReader()
+            Return objCommand.ExecuteReader(CommandBehavior.CloseConnection)
         Catch e As Exception
+            objConnection.Dispose()
             _ErrorMsg = "Δεν μπορώ να δημιουργήσω το DataReader" + vbCrLf + vbCrLf + e.Message
             RaiseEvent OnDataError(_ErrorMsg)
             Return Nothing

@@ -480,7 +480,7 @@ Public Class PictureBoxFlash
       _rectImage.Width = imageWidth
       ' For a 200x100 image in a 150x150 control, Width = 150 and Height = 100/200 * 150 = 75.
       ' With CenterImage, Y = (150 - 75) / 2 = 37.5, which CType rounds to 38.
-      _rectImage.Height = CType(Me.Image.Height / Me.Image.Width * imageHeight, Integer)
+      _rectImage.Height = CType(Me.Image.Height / Me.Image.Width * imageWidth, Integer)
       Select Case Me.SizeMode
         Case SizeModeEnum.Normal
           _rectImage.X = imageLeft
@@ -499,7 +499,7 @@ Public Class PictureBoxFlash
       _rectImage.Height = imageHeight
       ' For a 100x200 image in a 150x150 control, Height = 150 and Width = 100/200 * 150 = 75.
       ' With CenterImage, X rounds to 38.
-      _rectImage.Width = CType(Me.Image.Width / Me.Image.Height * imageWidth, Integer)
+      _rectImage.Width = CType(Me.Image.Width / Me.Image.Height * imageHeight, Integer)
       Select Case Me.SizeMode
         Case SizeModeEnum.Normal
           _rectImage.X = imageLeft

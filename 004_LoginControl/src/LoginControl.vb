@@ -40,9 +40,9 @@ Public Class LoginControl
         Me.ForeColorTextPassword = clr2
         Me.ForeColorButtonOK = clr2
         Me.ForeColorButtonCancel = clr2
-        Me.FontLabels = New Font(fnt.FontFamily, fnt.Size, fnt.Style)
-        Me.FontTextboxes = New Font(fnt.FontFamily, fnt.Size, fnt.Style)
-        Me.FontButtons = New Font(fnt.FontFamily, fnt.Size, fnt.Style)
+        Me.FontLabels = fnt
+        Me.FontTextboxes = fnt
+        Me.FontButtons = fnt
         ' Each font property below makes its own copies, so the temporary font can be disposed
         ' once they are set.
         fnt.Dispose()
@@ -571,6 +571,8 @@ Public Class LoginControl
                             ' That the user has exceeded the Tries
                             ' Someone must be listening . otherwise this is an error
                             RaiseEvent OnFailed()
+                            ' Past Tries, every later entry takes the guard's OnFailed below.
+                            _CurrentTry = _CurrentTry + 1
                         Else
                             ' Return to the program with the dialog errortext
                             MsgBox(ErrorText, MsgBoxStyle.Exclamation, ErrorTitle)
@@ -604,15 +606,13 @@ Public Class LoginControl
                     ' If CurrentTry >= Tries then raise the event OnFailed
                     ' otherwise return to the form with the dialog with the error message
                     If lFound = False Then
-                        ' This branch raises OnFailed without advancing _CurrentTry, so the
-                        ' counter stays equal to Tries. Every later wrong entry raises OnFailed
-                        ' again with no message box, while a correct entry still raises OnSucceed
-                        ' because the outer check still passes.
                         If _CurrentTry = Tries Then
                             ' Raise the event OnFailed() to tell the programmer.
                             ' That the user has exceeded the Tries
                             ' Someone must be listening . otherwise this is an error
                             RaiseEvent OnFailed()
+                            ' Past Tries, every later entry takes the guard's OnFailed below.
+                            _CurrentTry = _CurrentTry + 1
                         Else
                             ' Return to the program with the dialog errortext
                             MsgBox(ErrorText, MsgBoxStyle.Exclamation, ErrorTitle)
@@ -643,6 +643,8 @@ Public Class LoginControl
                             ' That the user has exceeded the Tries
                             ' Someone must be listening . otherwise this is an error
                             RaiseEvent OnFailed()
+                            ' Past Tries, every later entry takes the guard's OnFailed below.
+                            _CurrentTry = _CurrentTry + 1
                         Else
                             ' Return to the program with the dialog errortext
                             MsgBox(ErrorText, MsgBoxStyle.Exclamation, ErrorTitle)
@@ -675,6 +677,8 @@ Public Class LoginControl
                             ' That the user has exceeded the Tries
                             ' Someone must be listening . otherwise this is an error
                             RaiseEvent OnFailed()
+                            ' Past Tries, every later entry takes the guard's OnFailed below.
+                            _CurrentTry = _CurrentTry + 1
                         Else
                             ' Return to the program with the dialog errortext
                             MsgBox(ErrorText, MsgBoxStyle.Exclamation, ErrorTitle)

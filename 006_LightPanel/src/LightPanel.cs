@@ -117,10 +117,11 @@ namespace LightPanel
 		protected override void OnPaint(PaintEventArgs e) {
 			// The base paint runs first, so the gradient covers everything it drew.
 			base.OnPaint(e);
-			if (_GradientUse) {
+			// A width or height of 0 gives an empty rectangle, which the brush constructor rejects,
+			// so such a panel keeps the base paint.
+			if (_GradientUse && this.Width > 0 && this.Height > 0) {
 				_rectPanel = new Rectangle(0,0, this.Width,this.Height);
-				// Width is the start color and BackColor2 the end color. A width or height of 0
-				// gives an empty rectangle, which the brush constructor rejects.
+				// BackColor is the start color and BackColor2 the end color.
 				LinearGradientBrush brtPanel= new LinearGradientBrush(_rectPanel, this.BackColor, this.BackColor2, this._GradientDirection);
 				e.Graphics.FillRectangle(brtPanel, _rectPanel);
 				// The brush holds a GDI+ handle, so it is released on every paint rather than

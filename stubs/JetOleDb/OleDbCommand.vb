@@ -57,6 +57,10 @@ Namespace Global.System.Data.OleDb
             Return New OleDbDataReader(Inner.ExecuteReader())
         End Function
 
+        Public Function ExecuteReader(ByVal behavior As CommandBehavior) As OleDbDataReader
+            Return New OleDbDataReader(Inner.ExecuteReader(behavior))
+        End Function
+
         Public Sub Dispose() Implements IDisposable.Dispose
             Inner.Dispose()
         End Sub

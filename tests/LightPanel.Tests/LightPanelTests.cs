@@ -37,6 +37,20 @@ public class LightPanelTests
         }
     }
 
+    class Painted : LightPanel.LightPanel
+    {
+        public void PaintOn(Graphics g) { OnPaint(new PaintEventArgs(g, ClientRectangle)); }
+    }
+
+    [Fact]
+    public void APanelOfNoHeightPaintsWithoutItsGradient()
+    {
+        var panel = new Painted { Size = new Size(100, 0) };
+        using (var bmp = new Bitmap(10, 10))
+        using (var g = Graphics.FromImage(bmp))
+            panel.PaintOn(g);
+    }
+
     [Fact]
     public void WithoutGradientThePanelIsItsPlainBackColor()
     {

@@ -56,7 +56,8 @@ Public Class LoginControlTests
             Assert.Single(watcher.Captions)
         End Using
         Assert.Equal({"failed"}, Events)
+        ' Once the tries are spent, a right pair fails too.
         Enter("bill", "b2")
-        Assert.Equal({"failed", "succeed"}, Events)
+        Assert.Equal({"failed", "failed"}, Events)
     End Sub
 End Class

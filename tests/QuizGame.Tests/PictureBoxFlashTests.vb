@@ -48,8 +48,12 @@ Public Class PictureBoxFlashTests
     <InlineData(PictureBoxFlash.PictureBoxFlash.SizeModeEnum.CenterImage, 100, 200, 38, 0, 75, 150)>
     <InlineData(PictureBoxFlash.PictureBoxFlash.SizeModeEnum.StretchImage, 100, 200, 0, 0, 150, 150)>
     <InlineData(PictureBoxFlash.PictureBoxFlash.SizeModeEnum.AutoSize, 40, 30, 0, 0, 40, 30)>
+    <InlineData(PictureBoxFlash.PictureBoxFlash.SizeModeEnum.CenterImage, 200, 100, 0, 50, 100, 50, 100, 150)>
+    <InlineData(PictureBoxFlash.PictureBoxFlash.SizeModeEnum.CenterImage, 100, 200, 50, 0, 50, 100, 150, 100)>
     Public Sub EachSizeModePlacesTheImage(ByVal mode As PictureBoxFlash.PictureBoxFlash.SizeModeEnum, ByVal w As Integer, ByVal h As Integer,
-                                          ByVal x As Integer, ByVal y As Integer, ByVal rw As Integer, ByVal rh As Integer)
+                                          ByVal x As Integer, ByVal y As Integer, ByVal rw As Integer, ByVal rh As Integer,
+                                          Optional ByVal cw As Integer = 150, Optional ByVal ch As Integer = 150)
+        Pic.Size = New Size(cw, ch)
         Pic.FlashIn = False
         Pic.SizeMode = mode
         Pic.Image = Filled(w, h, Color.Green)

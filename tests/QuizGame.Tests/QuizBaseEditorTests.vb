@@ -327,6 +327,25 @@ Public Class QuizBaseEditorTests
     End Sub
 
     <Fact>
+    Public Sub DeletingALevelWithNoQuestionShownReloadsTheEditor()
+        Db.Scalar("delete from Questions")
+        OpenEditor()
+        Using New DialogWatcher(Function(f)
+                                    Dim dlg = TryCast(f, frmCategoryLevels)
+                                    If dlg Is Nothing Then Return False
+                                    dlg.BeginInvoke(New MethodInvoker(Sub()
+                                                                          Press(dlg.DatLevels, "btnDelete")
+                                                                          dlg.LbtnClose.PerformClick()
+                                                                      End Sub))
+                                    Return True
+                                End Function)
+            Editor.btnAddLevel.PerformClick()
+        End Using
+        Assert.Equal("2", Db.Scalar("select count(*) from Levels"))
+        Assert.Equal(2, Editor.cboLevels.Items.Count)
+    End Sub
+
+    <Fact>
     Public Sub DeletingIsNotOfferedWhileAQuestionIsBeingAdded()
         OpenEditor()
         Press(Editor.DatQuestions, "btnAdd")

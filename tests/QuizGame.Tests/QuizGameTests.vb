@@ -64,10 +64,11 @@ Public Class QuizGameTests
     <Fact>
     Public Sub ADatabaseThatCannotBeOpenedGivesTheMessageAndCloses()
         Module1.strConn = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & Db.Folder & "/missing.mdb"
-        Using watcher As New DialogWatcher()
+        ' Answering No to an exit question would keep a game with no questions open: none is asked.
+        Using watcher As New DialogWatcher() With {.Answer = DialogResult.No}
             OpenMain()
             Pump(300)
-            Assert.Equal({"QuizGame", "Εξοδος", "Αποθήκευση score"}, watcher.Captions)
+            Assert.Equal({"QuizGame"}, watcher.Captions)
         End Using
         Assert.True(Main.IsDisposed OrElse Not Main.Visible)
     End Sub
@@ -81,6 +82,25 @@ Public Class QuizGameTests
         Assert.Equal("30", Main.LblQuestionPoints.Text)
         Assert.Equal(2L, CurrentQuestionProperties.CategoryID)
         Assert.Equal(3L, CurrentQuestionProperties.LevelID)
+    End Sub
+
+    <Fact>
+    Public Sub TheDialogSelectsTheStoredCategoryByItsId()
+        Db.Scalar("delete from Categories where ID_Category=1")
+        OpenMain()
+        CurrentQuestionProperties.CategoryID = 2
+        CurrentQuestionProperties.LevelID = 2
+        Dim shown As String = Nothing
+        Using New DialogWatcher(Function(f)
+                                    Dim dlg = TryCast(f, frmSelectCategoryLevel)
+                                    If dlg Is Nothing Then Return False
+                                    shown = dlg.LstCategories.Text & "|" & dlg.LstLevels.Text
+                                    dlg.Close()
+                                    Return True
+                                End Function)
+            Main.mnuCategoryLevel.PerformClick()
+        End Using
+        Assert.Equal("Γεωγραφία|Μέτριο", shown)
     End Sub
 
     <Fact>
@@ -155,8 +175,9 @@ Public Class QuizGameTests
         OpenMain()
         CurrentPlayer.Pontoi = 40
         Dim newName As String = "Μαρία"
+        Dim dlg As frmNewPlayer = Nothing
         Using New DialogWatcher(Function(f)
-                                    Dim dlg = TryCast(f, frmNewPlayer)
+                                    dlg = TryCast(f, frmNewPlayer)
                                     If dlg Is Nothing Then Return False
                                     dlg.txtPlayerName.Text = newName
                                     dlg.LbtnOK.PerformClick()
@@ -166,6 +187,7 @@ Public Class QuizGameTests
             Assert.Equal("Άγνωστος|40", Db.Scalar("select PlayerName || '|' || Points from High_Scores"))
             Assert.Equal("Μαρία", Main.LblPlayerName.Text)
             Assert.Equal("0", Main.LblPlayerPoints.Text)
+            Assert.True(dlg.IsDisposed)
             ' An empty name changes nothing and saves nothing.
             CurrentPlayer.Pontoi = 10
             newName = ""

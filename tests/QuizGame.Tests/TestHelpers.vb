@@ -29,6 +29,16 @@ Public Class TestDatabase
         Return result
     End Function
 
+    ''' <summary>
+    ''' Whether this process holds the file open, from its descriptors in /proc.
+    ''' </summary>
+    Public Function IsOpenHere() As Boolean
+        Dim p As Process = Process.Start(New ProcessStartInfo("ls", "-l /proc/" & Process.GetCurrentProcess().Id & "/fd") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim result As String = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return result.Contains(FilePath)
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Try
             Directory.Delete(Folder, True)

@@ -134,7 +134,9 @@ Public Class clsDataManagerTests
         While reader.Read()
             names.Add(CStr(reader("Category")))
         End While
+        Assert.True(Db.IsOpenHere())
         reader.Close()
+        Assert.False(Db.IsOpenHere())
         Assert.Equal({"Ιστορία", "Γεωγραφία", "Επιστήμη"}, names)
 
         Dm.Open(Db.ConnectionString, "Select * from Levels", CommandType.Text)
