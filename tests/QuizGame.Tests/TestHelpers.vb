@@ -23,20 +23,21 @@ Public Class TestDatabase
     ''' Reads one value straight from the file, past every layer of the program.
     ''' </summary>
     Public Function Scalar(ByVal sql As String) As String
-        Dim p As Process = Process.Start(New ProcessStartInfo("sqlite3", """" & FilePath & """ """ & sql & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim result As String = p.StandardOutput.ReadToEnd().Trim()
-        p.WaitForExit()
-        Return result
+        Return Output("sqlite3", """" & FilePath & """ """ & sql & """").Trim()
     End Function
 
     ''' <summary>
     ''' Whether this process holds the file open, from its descriptors in /proc.
     ''' </summary>
     Public Function IsOpenHere() As Boolean
-        Dim p As Process = Process.Start(New ProcessStartInfo("ls", "-l /proc/" & Process.GetCurrentProcess().Id & "/fd") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Return Output("ls", "-l /proc/" & Process.GetCurrentProcess().Id & "/fd").Contains(FilePath)
+    End Function
+
+    Private Shared Function Output(ByVal program As String, ByVal arguments As String) As String
+        Dim p As Process = Process.Start(New ProcessStartInfo(program, arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Dim result As String = p.StandardOutput.ReadToEnd()
         p.WaitForExit()
-        Return result.Contains(FilePath)
+        Return result
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
