@@ -32,7 +32,7 @@ Public Class frmMain
 
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         'Hxos exodoy
-        If SoundsOn Then PlaySound(SoundsPath.QuitQame)
+        If SoundsOn Then PlaySound(SoundsPath.QuitGame)
         'Epibebaiwsh exodoy
         If MsgBox("Θέλετε να βγείτε από το παιχνίδι;", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Εξοδος") = MsgBoxResult.Yes Then
             'Apothikeysh toy score toy trexontos paikth
@@ -213,7 +213,7 @@ Public Class frmMain
     ''' <summary>
     ''' Each label passes its own position, 1 to 3, to compare against the Correct column.
     ''' </summary>
-    Private Sub LblAnswer1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LblAnswer2.MouseUp, LblAnswer1.MouseUp, LblAnswer3.MouseUp
+    Private Sub LblAnswer_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles LblAnswer2.MouseUp, LblAnswer1.MouseUp, LblAnswer3.MouseUp
         'Check if PauseMouseEvents is true and if this is the case exit this procedure
         If PauseMouseEvents Then Exit Sub
 
@@ -391,12 +391,12 @@ Public Class frmMain
         'An egine swsta h eisodos, anoigei h forma ths bashs erwthsewn
         If swSucceed Then
             Call SetWaitCursor()
-            Dim objQztToy As New frmQuizBase
+            Dim objQuizBase As New frmQuizBase
 
             'Show QuizBase
-            objQztToy.ShowDialog(Me)
+            objQuizBase.ShowDialog(Me)
 
-            objQztToy.Dispose()
+            objQuizBase.Dispose()
 
             ' The question table was loaded once in frmMain_Load, so edits made in the editor are
             ' not seen until the program is restarted.
@@ -620,7 +620,7 @@ Public Class frmMain
         SoundsPath.Win = PathApp & "Win.wav"
         SoundsPath.Loose = PathApp & "Loose.wav"
         SoundsPath.EntryGame = PathApp & "EntryGame.wav"
-        SoundsPath.QuitQame = PathApp & "QuitGame.wav"
+        SoundsPath.QuitGame = PathApp & "QuitGame.wav"
 
     End Sub
 
@@ -679,8 +679,7 @@ Public Class frmMain
     End Sub
 
     ''' <summary>
-    ''' The field names match the .wav file names built in SetGameSounds, except QuitQame, which
-    ''' points to QuitGame.wav.
+    ''' The field names match the .wav file names built in SetGameSounds.
     ''' </summary>
     Private Structure SoundsPathStruct
         'Ta paths twn sounds toy paixnidioy
@@ -691,7 +690,7 @@ Public Class frmMain
         Dim Win As String
         Dim Loose As String
         Dim EntryGame As String
-        Dim QuitQame As String
+        Dim QuitGame As String
     End Structure
 
     ''' <summary>
