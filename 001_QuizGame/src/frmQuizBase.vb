@@ -223,7 +223,7 @@ Public Class frmQuizBase
 
 #End Region
 
-#Region " Events Anwsers "
+#Region " Events Answers "
 
     Private Sub rdAnswer_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rdAnswer1.CheckedChanged, rdAnswer2.CheckedChanged, rdAnswer3.CheckedChanged
         ' The control is identified by its Name through late binding, so renaming a radio button
@@ -612,17 +612,17 @@ Public Class frmQuizBase
         Dim dlg As New frmFindQuestions(Me.DatCategories.objDataView, Me.DatLevels.objDataView)
         If dlg.ShowDialog(Me) = DialogResult.OK Then
             Dim FilterOld As String
-            Dim IdQuestation As Long
+            Dim IdQuestion As Long
             With DatQuestions
                 FilterOld = .FilterText
                 ' The current ID is kept so that, when the filter matches nothing, the old filter
                 ' is restored and the same record is reselected.
-                IdQuestation = CLng(.objDataView.Item(.RsPosition).Item("ID_Question"))
+                IdQuestion = CLng(.objDataView.Item(.RsPosition).Item("ID_Question"))
                 .RsFilter(dlg.FilterRow)
                 If .RsEmpty Then
                     MsgBox("Δεν βρέθηκε ερώτηση με αυτά τα κριτήρια αναζήτησης", MsgBoxStyle.Information, "Αναζήτηση/Φιλτράρισμα ερωτήσεων")
                     .RsFilter(FilterOld)
-                    .RsFind("ID_Question", IdQuestation)
+                    .RsFind("ID_Question", IdQuestion)
                 Else
                     .RsMoveFirst()
                 End If
@@ -637,13 +637,13 @@ Public Class frmQuizBase
 
     Private Sub FilterOffQuestions()
         Try
-            Dim IdQuestation As Long
+            Dim IdQuestion As Long
             With DatQuestions
                 ' The position is kept across removing the filter by finding the same ID again.
-                IdQuestation = CLng(.objDataView.Item(.RsPosition).Item("ID_Question"))
+                IdQuestion = CLng(.objDataView.Item(.RsPosition).Item("ID_Question"))
                 .RsFilter("")
                 TbtnFilterOff.Visible = False
-                .RsFind("ID_Question", IdQuestation)
+                .RsFind("ID_Question", IdQuestion)
                 ShowPosition(DatQuestions)
             End With
 
@@ -654,7 +654,7 @@ Public Class frmQuizBase
     Private Sub RefreshQuestions()
         ' The current ID is kept so the same record can be reselected after the reload. With no
         ' record shown the box is empty and the ID is 0.
-        Dim IdQuestation As Long = CLng(Val(txtIDQuestion.Text))
+        Dim IdQuestion As Long = CLng(Val(txtIDQuestion.Text))
         SetWaitCursor()
         Try
             _IsRefreshing = True
@@ -670,7 +670,7 @@ Public Class frmQuizBase
             End With
             BindQuestion()
             If txtIDQuestion.Text.Length > 0 Then
-                DatQuestions.RsFind("ID_Question", IdQuestation)
+                DatQuestions.RsFind("ID_Question", IdQuestion)
             End If
             ShowPosition(DatQuestions)
         Catch ex As Exception
