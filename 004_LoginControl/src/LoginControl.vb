@@ -121,28 +121,28 @@ Public Class LoginControl
         End Set
     End Property
 
-    Private _BackColorΒuttonOK As Color
+    Private _BackColorButtonOK As Color
     <Browsable(True), DescriptionAttribute("Το χρώμα φόντου του Button Login"), Category("Appearance"), EditorBrowsable(EditorBrowsableState.Always)> _
     Public Property BackColorButtonOK() As Color
         Get
-            Return _BackColorΒuttonOK
+            Return _BackColorButtonOK
         End Get
 
         Set(ByVal Value As Color)
-            _BackColorΒuttonOK = Value
+            _BackColorButtonOK = Value
             btnOK.BackColor = Value
         End Set
     End Property
 
-    Private _BackColorΒuttonCancel As Color
+    Private _BackColorButtonCancel As Color
     <Browsable(True), DescriptionAttribute("Το χρώμα φόντου του Button Ακύρωση"), Category("Appearance"), EditorBrowsable(EditorBrowsableState.Always)> _
     Public Property BackColorButtonCancel() As Color
         Get
-            Return _BackColorΒuttonCancel
+            Return _BackColorButtonCancel
         End Get
 
         Set(ByVal Value As Color)
-            _BackColorΒuttonCancel = Value
+            _BackColorButtonCancel = Value
             btnCancel.BackColor = Value
         End Set
     End Property
@@ -196,28 +196,28 @@ Public Class LoginControl
         End Set
     End Property
 
-    Private _ForeColorΒuttonOK As Color
+    Private _ForeColorButtonOK As Color
     <Browsable(True), DescriptionAttribute("Το χρώμα μελάνης του Button Login"), Category("Appearance"), EditorBrowsable(EditorBrowsableState.Always)> _
     Public Property ForeColorButtonOK() As Color
         Get
-            Return _ForeColorΒuttonOK
+            Return _ForeColorButtonOK
         End Get
 
         Set(ByVal Value As Color)
-            _ForeColorΒuttonOK = Value
+            _ForeColorButtonOK = Value
             btnOK.ForeColor = Value
         End Set
     End Property
 
-    Private _ForeColorΒuttonCancel As Color
+    Private _ForeColorButtonCancel As Color
     <Browsable(True), DescriptionAttribute("Το χρώμα μελάνης του Button Ακύρωση"), Category("Appearance"), EditorBrowsable(EditorBrowsableState.Always)> _
     Public Property ForeColorButtonCancel() As Color
         Get
-            Return _ForeColorΒuttonCancel
+            Return _ForeColorButtonCancel
         End Get
 
         Set(ByVal Value As Color)
-            _ForeColorΒuttonCancel = Value
+            _ForeColorButtonCancel = Value
             btnCancel.ForeColor = Value
         End Set
     End Property
