@@ -43,7 +43,7 @@ Partial Class frmFindQuestions
         'LightPanel1
         '
         Me.LightPanel1.BackColor2 = System.Drawing.Color.WhiteSmoke
-        Me.LightPanel1.BackGroundImage = Nothing
+        Me.LightPanel1.BackgroundImage = Nothing
         Me.LightPanel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LightPanel1.Controls.Add(Me.txtQuestionPart)
         Me.LightPanel1.Controls.Add(Me.cboLevels)

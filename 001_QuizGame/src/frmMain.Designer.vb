@@ -158,7 +158,7 @@ Partial Class frmMain
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.LpnlMain.BackColor2 = System.Drawing.Color.WhiteSmoke
-        Me.LpnlMain.BackGroundImage = Nothing
+        Me.LpnlMain.BackgroundImage = Nothing
         Me.LpnlMain.Controls.Add(Me.picSmiley)
         Me.LpnlMain.Controls.Add(Me.btnPlay)
         Me.LpnlMain.Controls.Add(Me.LblAnswer3)
@@ -330,7 +330,7 @@ Partial Class frmMain
         Me.LpnlCategoryLevel.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.LpnlCategoryLevel.BackColor2 = System.Drawing.Color.WhiteSmoke
-        Me.LpnlCategoryLevel.BackGroundImage = Nothing
+        Me.LpnlCategoryLevel.BackgroundImage = Nothing
         Me.LpnlCategoryLevel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LpnlCategoryLevel.Controls.Add(Me.LblQuestionPoints)
         Me.LpnlCategoryLevel.Controls.Add(Me.Label3)
@@ -416,7 +416,7 @@ Partial Class frmMain
         Me.LpnlPlayer.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.LpnlPlayer.BackColor2 = System.Drawing.Color.WhiteSmoke
-        Me.LpnlPlayer.BackGroundImage = Nothing
+        Me.LpnlPlayer.BackgroundImage = Nothing
         Me.LpnlPlayer.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LpnlPlayer.Controls.Add(Me.LblPlayerPoints)
         Me.LpnlPlayer.Controls.Add(Me.LblPlayerName)

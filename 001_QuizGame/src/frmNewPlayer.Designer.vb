@@ -34,7 +34,7 @@ Partial Class frmNewPlayer
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.LightPanel1.BackColor = System.Drawing.Color.Gold
         Me.LightPanel1.BackColor2 = System.Drawing.Color.WhiteSmoke
-        Me.LightPanel1.BackGroundImage = Nothing
+        Me.LightPanel1.BackgroundImage = Nothing
         Me.LightPanel1.Controls.Add(Me.LbtnCancel)
         Me.LightPanel1.Controls.Add(Me.LbtnOK)
         Me.LightPanel1.Controls.Add(Me.txtPlayerName)

@@ -139,7 +139,7 @@ Partial Class frmQuizBase
         'PnlCategoryLevels
         '
         Me.PnlCategoryLevels.BackColor2 = System.Drawing.Color.WhiteSmoke
-        Me.PnlCategoryLevels.BackGroundImage = Nothing
+        Me.PnlCategoryLevels.BackgroundImage = Nothing
         Me.PnlCategoryLevels.Controls.Add(Me.btnAddLevel)
         Me.PnlCategoryLevels.Controls.Add(Me.btnAddCategory)
         Me.PnlCategoryLevels.Controls.Add(Me.cboLevels)

@@ -64,15 +64,15 @@ namespace LightPanel
 		}
 		
 		//Hide BackgroundImage
-		[Browsable(false),EditorBrowsableAttribute(EditorBrowsableState.Never)] //BrowsableState.Never - Αποκρύπτει την ιδιότητα BackGroundImage
-		public new System.Drawing.Image BackGroundImage	{
+		[Browsable(false),EditorBrowsableAttribute(EditorBrowsableState.Never)] //BrowsableState.Never - Αποκρύπτει την ιδιότητα BackgroundImage
+		public new System.Drawing.Image BackgroundImage	{
 			get { return base.BackgroundImage;}
 			set {base.BackgroundImage=value;}
 		}
 		//END 1 of 2
 		#endregion
 		
-		#region  --------------  CONTRUCTOR  -----------------------------
+		#region  --------------  CONSTRUCTOR  -----------------------------
 		public LightPanel()
 		{		
 			//This call is required by the Windows Form Designer.
@@ -96,7 +96,7 @@ namespace LightPanel
 		protected override void OnPaintBackground(PaintEventArgs pevent) {
 			base.OnPaintBackground(pevent);
 		}
-		//END 2 or 2
+		//END 2 of 2
 		#endregion
 		
 		protected override void Dispose(bool disposing) {
