@@ -486,7 +486,6 @@ Public Class clsDataManager
     ''' returns True.
     ''' </summary>
     Public Function RsSort(ByVal ParamArray strKeyFields() As String) As Boolean
-        Dim i As Integer
         Dim strField As String = ""
         Dim strSort As String = ""
         Try
