@@ -54,7 +54,6 @@ Public Class frmHighScores
                 .Columns("ID_HighScore").Visible = False
                 .Columns("PlayerName").HeaderText = "Όνομα παίκτη"
                 .Columns("PlayerName").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
-                .Columns("PlayerName").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
                 .Columns("PlayerName").Width = 185
                 .Columns("Points").HeaderText = "Πόντοι"
                 .Columns("Points").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
