@@ -9,7 +9,6 @@ Public Class frmFindQuestions
         Set(ByVal Value As DataView)
             'Set the DataView object of Categories to our (local) variable
             Try
-                _DatFCategories = New DataView
                 _DatFCategories = Value
                 FillComboCategories()
             Catch
@@ -22,7 +21,6 @@ Public Class frmFindQuestions
         Set(ByVal Value As DataView)
             'Set the DataView object of Levels to our (local) variable
             Try
-                _DatFLevels = New DataView
                 _DatFLevels = Value
                 FillComboLevels()
             Catch
